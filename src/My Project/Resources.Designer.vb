@@ -1,0 +1,31 @@
+Namespace My.Resources
+
+    ''' <summary>
+    ''' Strongly typed access to the images in Resources.resx.
+    ''' </summary>
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("QuadViews_Companion_app.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property header() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("header"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property i() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("i"), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
