@@ -707,9 +707,12 @@ Public Class Form1
     End Sub
 
     Private Sub ButtonDefault_MouseClick(sender As Object, e As MouseEventArgs) Handles ButtonDefault.MouseClick
-        ' Reads the layer's installed settings file, and File.ReadAllLines throws if it is
-        ' missing. Keys absent from that file keep their current values. turbo_mode is skipped if
-        ' a turbo_mode line was already read during load.
+        ' Reads the layer's installed settings file. If it is missing, a message says so and every
+        ' value stays. Keys absent from that file keep their current values.
+        If Not File.Exists(MBucchiaPath) Then
+            MsgBox("QuadViews' own settings.cfg was not found, so no defaults were loaded:" & vbCrLf & vbCrLf & Replace(MBucchiaPath, "\\", "\"), MsgBoxStyle.OkOnly, "QuadViews Companion File Check")
+            Exit Sub
+        End If
         Dim lines As String() = File.ReadAllLines(MBucchiaPath)
         For Each line As String In lines
 

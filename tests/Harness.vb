@@ -29,6 +29,21 @@ Public Module Harness
         Raise(control, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
     End Sub
 
+    ''' <summary>
+    ''' Starts a timer on this thread that closes every window but Form1, since a message box is
+    ''' modal. Its Tag keeps the title of the last one closed.
+    ''' </summary>
+    Public Function MessageBoxCloser() As Timer
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If TypeOf open IsNot Form1 Then closer.Tag = open.Text : open.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Return closer
+    End Function
+
     ''' <summary>Clicks Apply and checks that settings.cfg holds each expected line.</summary>
     Public Function Applied(form As Form1, ParamArray expected As String()) As String()
         Click(form.ButtonApply)

@@ -63,14 +63,7 @@ Public Class LoadTests
     <Fact>
     Public Sub AnOlderFileIsRenamedAndReplacedByTheTemplate()
         Dim old = "smoothen_focus_view_edges=0.4" & vbCrLf & "turbo_mode=0" & vbCrLf
-        ' The message box is modal: a timer on this thread closes it once it is open.
-        Dim closer As New Timer With {.Interval = 200}
-        AddHandler closer.Tick, Sub()
-                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                        If TypeOf open IsNot Form1 Then open.Close()
-                                    Next
-                                End Sub
-        closer.Start()
+        Dim closer = MessageBoxCloser()
         Using form = Start(Header.Substring(2) & vbCrLf & old)
             closer.Stop()
             Dim folder = Path.GetDirectoryName(SettingsPath())

@@ -27,16 +27,22 @@ Public Class PresetTests
         Using form = Start()
             ' Program Files is empty under Mono, so the layer's file lies under the working directory.
             Environment.CurrentDirectory = Path.GetDirectoryName(SettingsPath())
-            Directory.CreateDirectory("OpenXR-Quad-Views-Foveated")
-            File.WriteAllText(Path.Combine("OpenXR-Quad-Views-Foveated", "settings.cfg"),
-                "# sharpen_focus_view=0.5" & vbCrLf &
-                "horizontal_focus_section=0.45" & vbCrLf &
-                "focus_multiplier=1.1" & vbCrLf &
-                "peripheral_multiplier=0.6" & vbCrLf &
-                "debug_focus_view=1" & vbCrLf &
-                "vertical_focus_offset=0")
             form.HSVerticalFocusSize.Value = 40
             Try
+                ' With the layer not installed, a message says so and every value stays.
+                Dim closer = MessageBoxCloser()
+                Click(form.ButtonDefault)
+                closer.Stop()
+                Assert.Equal("QuadViews Companion File Check", closer.Tag)
+                Assert.Equal(70, form.HSFoveateSharpness.Value)
+                Directory.CreateDirectory("OpenXR-Quad-Views-Foveated")
+                File.WriteAllText(Path.Combine("OpenXR-Quad-Views-Foveated", "settings.cfg"),
+                    "# sharpen_focus_view=0.5" & vbCrLf &
+                    "horizontal_focus_section=0.45" & vbCrLf &
+                    "focus_multiplier=1.1" & vbCrLf &
+                    "peripheral_multiplier=0.6" & vbCrLf &
+                    "debug_focus_view=1" & vbCrLf &
+                    "vertical_focus_offset=0")
                 Click(form.ButtonDefault)
             Finally
                 Environment.CurrentDirectory = workingDirectory
