@@ -10,8 +10,8 @@ Public Class Form1
     Dim sharpen_focus_view As Double = 0.7
     Dim turbo_mode As Integer = 1
     ''' <summary>
-    ''' Set once the first turbo_mode line has been read. It is never reset, so later reads skip
-    ''' turbo_mode.
+    ''' Set once the first turbo_mode line of a file has been read, so later lines skip
+    ''' turbo_mode. QV Defaults resets it before reading the layer's file.
     ''' </summary>
     Dim turbo_mode_read As Integer = 0
     ''' <summary>
@@ -317,7 +317,8 @@ Public Class Form1
     ''' <summary>
     ''' Each range check matches the slider's Minimum and Maximum, so an out-of-range value falls
     ''' back to the default position instead of raising an error on assignment. Foveate resolution
-    ''' is set before peripheral, so it is checked against the peripheral value still on screen.
+    ''' is set before peripheral, so it is checked against the peripheral value still on screen,
+    ''' and set again once peripheral holds its own value.
     ''' </summary>
     Public Sub Populate_Controls()
 
@@ -351,14 +352,14 @@ Public Class Form1
         End If
 
 
+        Dim foveate As Integer = 100
         If focus_multiplier >= 0.71 And focus_multiplier <= 1.73 Then
             ' Inverse of the square root taken in the slider handler. 1.414 gives 199.94, which
-            ' the Integer property rounds to 200. The accepted range 0.71 to 1.73 squares to 50
+            ' the Integer conversion rounds to 200. The accepted range 0.71 to 1.73 squares to 50
             ' and 299, inside the slider's 50 to 300.
-            HSFoveateResolution.Value = focus_multiplier * focus_multiplier * 100
-        Else
-            HSFoveateResolution.Value = 100
+            foveate = focus_multiplier * focus_multiplier * 100
         End If
+        HSFoveateResolution.Value = foveate
 
         If peripheral_multiplier >= 0.1 And peripheral_multiplier <= 0.99 Then
             ' The range 0.1 to 0.99 squares to 1 and 98, inside the slider's 1 to 99. A multiplier
@@ -367,6 +368,7 @@ Public Class Form1
         Else
             HSPeripheralResolution.Value = 50
         End If
+        HSFoveateResolution.Value = foveate
 
         If vertical_focus_offset >= -0.5 And vertical_focus_offset <= 0.5 Then
             HSVerticalFocusOffset.Value = vertical_focus_offset * 100
@@ -713,6 +715,7 @@ Public Class Form1
             MsgBox("QuadViews' own settings.cfg was not found, so no defaults were loaded:" & vbCrLf & vbCrLf & Replace(MBucchiaPath, "\\", "\"), MsgBoxStyle.OkOnly, "QuadViews Companion File Check")
             Exit Sub
         End If
+        turbo_mode_read = 0
         Dim lines As String() = File.ReadAllLines(MBucchiaPath)
         For Each line As String In lines
 
