@@ -63,7 +63,8 @@ Public Class Form1
             Dim fs As FileStream = File.Create(PrePath)
             ' Replacing commas keeps decimals dot-separated when the culture formats doubles with
             ' a comma, so 0,35 becomes 0.35. The fixed-section keys take the focus fields, which
-            ' still hold their initial values at this point.
+            ' still hold their initial values at this point, but for peripheral_multiplier: the
+            ' designer sets its slider while the foveate one is still 0, and the clamp steps it down.
             Dim l As Byte() = New UTF8Encoding(True).GetBytes("# QuadViews configuration file created using IxviVex's QuadViews Companion App." & vbCrLf & vbCrLf &
                 "# Common settings for all headsets (unless overriden below)." & vbCrLf &
                 "smoothen_focus_view_edges=" & "0.2" & vbCrLf &
@@ -72,7 +73,7 @@ Public Class Form1
                 "# Fixed Foveated rendering settings for fallback when eye tracker is not available (Pimax Crystal Light)." & vbCrLf &
                 "horizontal_fixed_section=" & Replace(horizontal_focus_section, ",", ".") & vbCrLf &
                 "vertical_fixed_section=" & Replace(vertical_focus_section, ",", ".") & vbCrLf &
-                "peripheral_multiplier=" & Replace(peripheral_multiplier, ",", ".") & vbCrLf &
+                "peripheral_multiplier=" & "0.5" & vbCrLf &
                 "focus_multiplier=" & Replace(focus_multiplier, ",", ".") & vbCrLf &
                 "debug_eye_gaze=" & debug_eye_gaze & vbCrLf &
                 "debug_focus_view=" & debug_focus_view & vbCrLf &
@@ -161,7 +162,7 @@ Public Class Form1
                 "# Fixed Foveated rendering settings for fallback when eye tracker is not available (Pimax Crystal Light)." & vbCrLf &
                 "horizontal_fixed_section=" & Replace(horizontal_focus_section, ",", ".") & vbCrLf &
                 "vertical_fixed_section=" & Replace(vertical_focus_section, ",", ".") & vbCrLf &
-                "peripheral_multiplier=" & Replace(peripheral_multiplier, ",", ".") & vbCrLf &
+                "peripheral_multiplier=" & "0.5" & vbCrLf &
                 "focus_multiplier=" & Replace(focus_multiplier, ",", ".") & vbCrLf &
                 "debug_eye_gaze=" & debug_eye_gaze & vbCrLf &
                 "debug_focus_view=" & debug_focus_view & vbCrLf &

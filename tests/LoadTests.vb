@@ -4,7 +4,9 @@ Public Class LoadTests
     <Fact>
     Public Sub FirstStartWritesTheTemplateAndShowsIt()
         Using form = Start()
-            Assert.Equal(Header, File.ReadAllLines(SettingsPath())(0))
+            Dim lines = File.ReadAllLines(SettingsPath())
+            Assert.Equal(Header, lines(0))
+            Assert.Equal("peripheral_multiplier=0.5", lines(Array.IndexOf(lines, "vertical_fixed_section=0.35") + 1))
             ' The template's peripheral_multiplier=0.5 squares to 25, away from the slider's own 50.
             Assert.Equal(25, form.HSPeripheralResolution.Value)
             Assert.Equal("25", form.PRText.Text)
@@ -69,7 +71,9 @@ Public Class LoadTests
             Dim folder = Path.GetDirectoryName(SettingsPath())
             Dim renamed = Directory.GetFiles(folder, "settings*.cfg").Single(Function(f) f <> SettingsPath())
             Assert.Equal(Header.Substring(2) & vbCrLf & old, File.ReadAllText(renamed))
-            Assert.Equal(Header, File.ReadAllLines(SettingsPath())(0))
+            Dim lines = File.ReadAllLines(SettingsPath())
+            Assert.Equal(Header, lines(0))
+            Assert.Equal("peripheral_multiplier=0.5", lines(Array.IndexOf(lines, "vertical_fixed_section=0.35") + 1))
             Assert.Equal(20, form.HSTransitionThickness.Value)
             Assert.True(form.CBTurbo.Checked)
             Assert.False(form.ButtonApply.Enabled)
